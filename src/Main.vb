@@ -146,7 +146,7 @@ Public Class Main
             Dim cuil, dni, Apellido_nombre As New ParameterDiscreteValue 'Se utiliza para mandar tres parametros al crystal reporte
 
             cuil.Value = Tbx_Cuil2.Text
-            dni.Value = "DU " & Tbx_Dni.Text.Replace(".", "")
+            dni.Value = "DU " & Tbx_Dni.Text.Replace(".", "").Replace("_", "")
             Apellido_nombre.Value = ApellidoNombre.ToUpper
 
 

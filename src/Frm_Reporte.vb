@@ -1,0 +1,3 @@
+Public Class Frm_Reporte
+
+End Class
