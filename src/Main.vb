@@ -119,7 +119,7 @@ Public Class Main
 
     Private Sub Link_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles Link.LinkClicked
         Dim result As Object
-        result = ShellExecute(IntPtr.Zero, "Open", "http://www.sitio.example", 0, 0, 1)
+        result = ShellExecute(IntPtr.Zero, "Open", "http://www.sitio.example", "", "", 1)
     End Sub
 
     Private Sub MTS_Acerca_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MTS_Acerca.Click

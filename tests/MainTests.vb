@@ -154,7 +154,7 @@ Public Class MainTests
         IO.Directory.CreateDirectory(carpeta)
         Dim abierto = IO.Path.Combine(carpeta, "abierto")
         Dim opener = IO.Path.Combine(carpeta, "xdg-open")
-        IO.File.WriteAllText(opener, "#!/bin/sh" & vbLf & "echo ""$@"" > """ & abierto & ".tmp"" && mv """ & abierto & ".tmp"" """ & abierto & """" & vbLf)
+        IO.File.WriteAllText(opener, "#!/bin/sh" & vbLf & "echo ""$@"" ""$(pwd -P)"" > """ & abierto & ".tmp"" && mv """ & abierto & ".tmp"" """ & abierto & """" & vbLf)
         Process.Start("chmod", "+x " & opener).WaitForExit()
         Dim path = Environment.GetEnvironmentVariable("PATH")
         Environment.SetEnvironmentVariable("PATH", carpeta & IO.Path.PathSeparator & path)
@@ -166,7 +166,7 @@ Public Class MainTests
             While Not IO.File.Exists(abierto) AndAlso espera.Elapsed.TotalSeconds < 10
                 Threading.Thread.Sleep(50)
             End While
-            Assert.Equal("http://www.sitio.example" & vbLf, IO.File.ReadAllText(abierto))
+            Assert.Equal("http://www.sitio.example " & Environment.CurrentDirectory & vbLf, IO.File.ReadAllText(abierto))
         Finally
             Environment.SetEnvironmentVariable("PATH", path)
             IO.Directory.Delete(carpeta, True)
