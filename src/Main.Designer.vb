@@ -38,7 +38,7 @@ Partial Class Main
         Me.MTS_Acerca = New System.Windows.Forms.ToolStripMenuItem
         Me.PictureBox1 = New System.Windows.Forms.PictureBox
         Me.LinkLabel1 = New System.Windows.Forms.LinkLabel
-        Me.Tbx_Imprimir = New System.Windows.Forms.Button
+        Me.Btn_Imprimir = New System.Windows.Forms.Button
         Me.Mst_Superior.SuspendLayout()
         CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
@@ -141,18 +141,18 @@ Partial Class Main
         Me.LinkLabel1.Name = "LinkLabel1"
         Me.LinkLabel1.TabStop = True
         '
-        'Tbx_Imprimir
+        'Btn_Imprimir
         '
-        resources.ApplyResources(Me.Tbx_Imprimir, "Tbx_Imprimir")
-        Me.Tbx_Imprimir.Name = "Tbx_Imprimir"
-        Me.Tbx_Imprimir.UseVisualStyleBackColor = True
+        resources.ApplyResources(Me.Btn_Imprimir, "Btn_Imprimir")
+        Me.Btn_Imprimir.Name = "Btn_Imprimir"
+        Me.Btn_Imprimir.UseVisualStyleBackColor = True
         '
         'Main
         '
         resources.ApplyResources(Me, "$this")
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.SystemColors.ControlLight
-        Me.Controls.Add(Me.Tbx_Imprimir)
+        Me.Controls.Add(Me.Btn_Imprimir)
         Me.Controls.Add(Me.LinkLabel1)
         Me.Controls.Add(Me.Web_Adsense)
         Me.Controls.Add(Me.Tbx_Dni)
@@ -189,6 +189,6 @@ Partial Class Main
     Friend WithEvents MTS_Acerca As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MTS_Ayuda As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents LinkLabel1 As System.Windows.Forms.LinkLabel
-    Friend WithEvents Tbx_Imprimir As System.Windows.Forms.Button
+    Friend WithEvents Btn_Imprimir As System.Windows.Forms.Button
 
 End Class

@@ -94,7 +94,7 @@ Public Class Main
                 Tbx_Cuil2.Text = Microsoft.VisualBasic.Strings.Left(Resultado, 2) & "-" & Mid(Resultado, 3, 8) & "-" & Microsoft.VisualBasic.Strings.Right(Resultado, 1)
                 ' Printing is enabled only here, and a DNI edit disables it again, so the
                 ' certificate never pairs a CUIL with a different DNI.
-                Tbx_Imprimir.Enabled = True
+                Btn_Imprimir.Enabled = True
 
             End If
         Else
@@ -131,7 +131,7 @@ Public Class Main
 
     End Sub
 
-    Private Sub Tbx_Imprimir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tbx_Imprimir.Click
+    Private Sub Btn_Imprimir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Imprimir.Click
         Dim ApellidoNombre As String
 
         ApellidoNombre = InputBox("Ingrese el Apellido y Nombre Completo", "Complete los datos:")
@@ -164,6 +164,6 @@ Public Class Main
     End Sub
 
     Private Sub Tbx_Dni_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tbx_Dni.TextChanged
-        Tbx_Imprimir.Enabled = False
+        Btn_Imprimir.Enabled = False
     End Sub
 End Class

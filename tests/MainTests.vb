@@ -54,15 +54,15 @@ Public Class MainTests
 
     <Fact>
     Public Sub ComputesTheCuilAndEnablesPrintingUntilTheDniChanges()
-        Assert.False(Ventana.Tbx_Imprimir.Enabled)
+        Assert.False(Ventana.Btn_Imprimir.Enabled)
         Calcular("12345678", "Masculino")
 
         Assert.Equal("20123456786", Ventana.Tbx_Cuil.Text)
         Assert.Equal("20-12345678-6", Ventana.Tbx_Cuil2.Text)
-        Assert.True(Ventana.Tbx_Imprimir.Enabled)
+        Assert.True(Ventana.Btn_Imprimir.Enabled)
 
         Ventana.Tbx_Dni.Text = "12345679"
-        Assert.False(Ventana.Tbx_Imprimir.Enabled)
+        Assert.False(Ventana.Btn_Imprimir.Enabled)
     End Sub
 
     <Theory>
@@ -85,7 +85,7 @@ Public Class MainTests
 
         Assert.Equal({mensaje}, mensajes)
         Assert.Equal("", Ventana.Tbx_Cuil.Text)
-        Assert.False(Ventana.Tbx_Imprimir.Enabled)
+        Assert.False(Ventana.Btn_Imprimir.Enabled)
     End Sub
 
     <Fact>
@@ -129,7 +129,7 @@ Public Class MainTests
     Public Sub PrintsTheCertificateWithTheNameInCapitals(ByVal dni As String, ByVal documento As String, ByVal cuil As String)
         Calcular(dni, "Masculino")
 
-        Dim mensajes = Respondiendo("Perez Juan", Sub() Ventana.Tbx_Imprimir.PerformClick())
+        Dim mensajes = Respondiendo("Perez Juan", Sub() Ventana.Btn_Imprimir.PerformClick())
 
         Assert.Empty(mensajes)
         Dim reporte = Application.OpenForms.OfType(Of CUIL.Frm_Reporte)().Single()
@@ -142,7 +142,7 @@ Public Class MainTests
     Public Sub PrintingWithNoNameShowsItsErrorAndNoReport()
         Calcular("12345678", "Masculino")
 
-        Dim mensajes = Respondiendo("", Sub() Ventana.Tbx_Imprimir.PerformClick())
+        Dim mensajes = Respondiendo("", Sub() Ventana.Btn_Imprimir.PerformClick())
 
         Assert.Equal({"No ha ingresado ningún dato"}, mensajes)
         Assert.Empty(Application.OpenForms.OfType(Of CUIL.Frm_Reporte)())
