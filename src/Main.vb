@@ -118,8 +118,7 @@ Public Class Main
     End Sub
 
     Private Sub Link_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles Link.LinkClicked
-        Dim result As Object
-        result = ShellExecute(IntPtr.Zero, "Open", "http://www.sitio.example", "", "", 1)
+        ShellExecute(IntPtr.Zero, "Open", "http://www.sitio.example", "", "", SW_NORMAL)
     End Sub
 
     Private Sub MTS_Acerca_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MTS_Acerca.Click
